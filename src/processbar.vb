@@ -1,0 +1,3 @@
+Public Class processbar
+
+End Class
