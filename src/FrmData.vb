@@ -176,11 +176,11 @@ Public Class FrmData
     Private Sub LoadToLvList(ByVal TxtCode As String)
         On Error Resume Next
         If TxtCode = "" Then Exit Sub
-        ' R1 is UBound minus one, so the last piece is skipped. "a\r\nb\r\n" splits to
-        ' {"a","b",""}, and R1=1 covers a and b. A final line without a trailing CRLF is not read.
+        ' R1 is UBound, so the last piece is read too: a final line without a trailing CRLF is kept,
+        ' and the empty piece after a final CRLF is skipped.
         Dim TxtSplit = Split(TxtCode, vbCrLf)
         Dim R1 As Long
-        R1 = UBound(TxtSplit) - 1
+        R1 = UBound(TxtSplit)
 
         Dim K1 As Long
         Dim TxtEmail As String
