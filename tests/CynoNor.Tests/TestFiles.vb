@@ -12,10 +12,7 @@ Module TestFiles
         CynoNor.ModMain.Config_FilePath = Path.Combine(Dir, "Config.xml")
         CynoNor.ModMain.ReCodeList_FilePath = Path.Combine(Dir, "ReCodeList.xml")
         CynoNor.ModMain.SiteList_FilePath = Path.Combine(Dir, "SiteList.xml")
-        If SiteListXml IsNot Nothing Then
-            CynoNor.ModMain.SiteList_FilePath = Path.GetTempFileName()
-            File.WriteAllText(CynoNor.ModMain.SiteList_FilePath, SiteListXml)
-        End If
+        If SiteListXml IsNot Nothing Then CynoNor.ModMain.SiteList_FilePath = TempFile(SiteListXml)
     End Sub
 
     Public Function TempFile(ByVal Text As String) As String
