@@ -36,8 +36,8 @@ Public Class FrmData
             If StrType = "完成" Then
                 Dim x1 As System.Windows.Forms.DialogResult
                 x1 = MessageBox.Show("全部分析完成，请导出保存结果！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                FrmMain.TxtBar1.Text = "邮箱:" & EmailNum
-                FrmMain.TextBox1.Text = "全部分析完成，请导出保存结果,共计邮箱数量 " & EmailNum & " 去除重复邮箱 " & EmailDelMun
+                FrmMain.TxtBar1.Text = "邮箱:" & FrmMain.Lv_MailList.Items.Count
+                FrmMain.TextBox1.Text = "全部分析完成，请导出保存结果,共计邮箱数量 " & EmailNum - EmailDelMun & " 去除重复邮箱 " & EmailDelMun
                 Me.Close()
 
                 '状态显示
@@ -123,7 +123,7 @@ Public Class FrmData
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         '删除邮箱列表文件
-        If FileList.SelectedItems.Count = 0 Then
+        If FileList.SelectedItems.Count = 0 Or (T IsNot Nothing AndAlso T.IsAlive) Then
             Exit Sub
         End If
         ' Only the item at SelectedIndex is removed.
@@ -137,7 +137,8 @@ Public Class FrmData
             MessageBox.Show("请添加邮箱列表文件！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
-        ' Each click starts a new thread, and Go reads FileList from that thread.
+        ' A click while T still runs starts nothing, so one thread at a time reads FileList.
+        If T IsNot Nothing AndAlso T.IsAlive Then Exit Sub
         T = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf Go))
         With T
             .Name = "LodEmail"
@@ -195,7 +196,7 @@ Public Class FrmData
 
     End Sub
 
-    Private Sub FrmData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmData_FormClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosed
         On Error Resume Next
         T.Abort()
 

@@ -9,13 +9,14 @@ Public Class FormsTests
         Data.FileList.Items.AddRange(Files)
         Dim Closer As New Timer With {.Interval = 100}
         AddHandler Closer.Tick, Sub()
-                                    For Each Box As Form In Application.OpenForms
+                                    For Each Box As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                         If Box.Text = "提示" Then Box.Close()
                                     Next
                                 End Sub
         Closer.Start()
         Data.Button2.PerformClick()
-        WaitFor(Function() Data.IsDisposed)
+        Data.Button2.PerformClick() '分析中再点开始，不再读一遍
+        WaitFor(Function() Data.IsDisposed AndAlso Not Data.T.IsAlive)
         Closer.Dispose()
     End Sub
 
@@ -39,8 +40,8 @@ Public Class FormsTests
         Try
             Import(Main, First, Second)
             Assert.Equal({"a@x.com", "b@x.com", "c@x.com", "d@x.com"}, ListOf(Main))
-            Assert.Equal("邮箱:5", Main.TxtBar1.Text)
-            Assert.Equal("全部分析完成，请导出保存结果,共计邮箱数量 5 去除重复邮箱 1", Main.TextBox1.Text)
+            Assert.Equal("邮箱:4", Main.TxtBar1.Text)
+            Assert.Equal("全部分析完成，请导出保存结果,共计邮箱数量 4 去除重复邮箱 1", Main.TextBox1.Text)
         Finally
             Main.Dispose()
         End Try
