@@ -72,59 +72,58 @@ Module ModMain
     End Sub
 
     Private Sub UpdateSiteList()
-        Dim xmlDoc As XmlDocument
-        xmlDoc = New XmlDocument
-        xmlDoc.Load(SiteList_FilePath)
-        Dim listelemt As XmlNode
-        Dim Version As String
-        Dim listI As Integer
-        Dim U1 As XmlElement
-        listelemt = xmlDoc.SelectSingleNode("Doc")
-        Version = listelemt.Attributes("Version").InnerText
-        '-----------------------添加新节点
-        If Version <> "5.0" Then
-            listelemt.Attributes("Version").InnerText = "5.0"
-            Dim m As XmlNodeList = xmlDoc.SelectNodes("Doc/ListUrl")
-            For listI = 0 To m.Count - 1
-                '是否采集链接
-                U1 = xmlDoc.CreateElement("IFGetHref")
-                U1.InnerText = "False"
-                m.Item(listI).AppendChild(U1)
-                '采集链接
-                U1 = xmlDoc.CreateElement("GetHref")
-                U1.InnerText = ""
-                m.Item(listI).AppendChild(U1)
-
-            Next
-            xmlDoc.Save(SiteList_FilePath)
-
-        End If
-        xmlDoc = Nothing
-
-    End Sub
-
-    '-----------------------------------------------------------加载配置文件
-    Public Sub LoadConfig()
         Try
             Dim xmlDoc As XmlDocument
             xmlDoc = New XmlDocument
-            xmlDoc.Load(Config_FilePath)
-            Sys_IfAutoSave = CType(xmlDoc.SelectSingleNode("Configuration/IfAutoSave").InnerText, String)      '是否自动保存
-            Sys_AutoSavePath = xmlDoc.SelectSingleNode("Configuration/AutoSavePath").InnerText           '自动保存路径
-            Sys_IfShutDown = CType(xmlDoc.SelectSingleNode("Configuration/IfShutDown").InnerText, String)       '搜索完后是否自动关机
-            Sys_GetPauseNum = CType(xmlDoc.SelectSingleNode("Configuration/GetPauseNum").InnerText, String)      '获取份页数
-            Sys_PauseTimes = CType(xmlDoc.SelectSingleNode("Configuration/PauseTimes").InnerText, String)       '暂停时间
-            Sys_IfDelRepeat = CType(xmlDoc.SelectSingleNode("Configuration/IfDelRepeat").InnerText, String)      '已搜索的地址不搜索
-            Sys_SoftIcoTrue = CType(xmlDoc.SelectSingleNode("Configuration/SoftIcoTrue").InnerText, String)      '是否加载图标库
-            Sys_IFGetDomainName = CType(xmlDoc.SelectSingleNode("Configuration/IFGetDomainName").InnerText, String)  '是否采集网址
-            Sys_RepTxt = xmlDoc.SelectSingleNode("Configuration/RepTxt").InnerText            '替换的文字
-            Sys_IfSaveLog = CType(xmlDoc.SelectSingleNode("Configuration/IfSaveLog").InnerText, String)      '是否保存日志
-            xmlDoc = Nothing
+            xmlDoc.Load(SiteList_FilePath)
+            Dim listelemt As XmlNode
+            Dim Version As String
+            Dim listI As Integer
+            Dim U1 As XmlElement
+            listelemt = xmlDoc.SelectSingleNode("Doc")
+            Version = listelemt.Attributes("Version").InnerText
+            '-----------------------添加新节点
+            If Version <> "5.0" Then
+                listelemt.Attributes("Version").InnerText = "5.0"
+                Dim m As XmlNodeList = xmlDoc.SelectNodes("Doc/ListUrl")
+                For listI = 0 To m.Count - 1
+                    '是否采集链接
+                    U1 = xmlDoc.CreateElement("IFGetHref")
+                    U1.InnerText = "False"
+                    m.Item(listI).AppendChild(U1)
+                    '采集链接
+                    U1 = xmlDoc.CreateElement("GetHref")
+                    U1.InnerText = ""
+                    m.Item(listI).AppendChild(U1)
 
+                Next
+                xmlDoc.Save(SiteList_FilePath)
+
+            End If
+            xmlDoc = Nothing
 
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    '-----------------------------------------------------------加载配置文件
+    Public Sub LoadConfig()
+        On Error Resume Next
+        Dim xmlDoc As XmlDocument
+        xmlDoc = New XmlDocument
+        xmlDoc.Load(Config_FilePath)
+        Sys_IfAutoSave = CType(xmlDoc.SelectSingleNode("Configuration/IfAutoSave").InnerText, String)      '是否自动保存
+        Sys_AutoSavePath = xmlDoc.SelectSingleNode("Configuration/AutoSavePath").InnerText           '自动保存路径
+        Sys_IfShutDown = CType(xmlDoc.SelectSingleNode("Configuration/IfShutDown").InnerText, String)       '搜索完后是否自动关机
+        Sys_GetPauseNum = CType(xmlDoc.SelectSingleNode("Configuration/GetPauseNum").InnerText, String)      '获取份页数
+        Sys_PauseTimes = CType(xmlDoc.SelectSingleNode("Configuration/PauseTimes").InnerText, String)       '暂停时间
+        Sys_IfDelRepeat = CType(xmlDoc.SelectSingleNode("Configuration/IfDelRepeat").InnerText, String)      '已搜索的地址不搜索
+        Sys_SoftIcoTrue = CType(xmlDoc.SelectSingleNode("Configuration/SoftIcoTrue").InnerText, String)      '是否加载图标库
+        Sys_IFGetDomainName = CType(xmlDoc.SelectSingleNode("Configuration/IFGetDomainName").InnerText, String)  '是否采集网址
+        Sys_RepTxt = xmlDoc.SelectSingleNode("Configuration/RepTxt").InnerText            '替换的文字
+        Sys_IfSaveLog = CType(xmlDoc.SelectSingleNode("Configuration/IfSaveLog").InnerText, String)      '是否保存日志
+        xmlDoc = Nothing
     End Sub
     '---------------------------------------------------------加载编码库
     Public Sub LoadReCodeList()
