@@ -123,7 +123,7 @@ Public Class FrmData
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         '删除邮箱列表文件
-        If FileList.SelectedItems.Count = 0 Or (T IsNot Nothing AndAlso T.IsAlive) Then
+        If FileList.SelectedItems.Count = 0 OrElse (T IsNot Nothing AndAlso T.IsAlive) Then
             Exit Sub
         End If
         ' Only the item at SelectedIndex is removed.
