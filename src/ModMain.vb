@@ -113,16 +113,16 @@ Module ModMain
         Dim xmlDoc As XmlDocument
         xmlDoc = New XmlDocument
         xmlDoc.Load(Config_FilePath)
-        Sys_IfAutoSave = CType(xmlDoc.SelectSingleNode("Configuration/IfAutoSave").InnerText, String)      '是否自动保存
+        Sys_IfAutoSave = xmlDoc.SelectSingleNode("Configuration/IfAutoSave").InnerText      '是否自动保存
         Sys_AutoSavePath = xmlDoc.SelectSingleNode("Configuration/AutoSavePath").InnerText           '自动保存路径
-        Sys_IfShutDown = CType(xmlDoc.SelectSingleNode("Configuration/IfShutDown").InnerText, String)       '搜索完后是否自动关机
-        Sys_GetPauseNum = CType(xmlDoc.SelectSingleNode("Configuration/GetPauseNum").InnerText, String)      '获取份页数
-        Sys_PauseTimes = CType(xmlDoc.SelectSingleNode("Configuration/PauseTimes").InnerText, String)       '暂停时间
-        Sys_IfDelRepeat = CType(xmlDoc.SelectSingleNode("Configuration/IfDelRepeat").InnerText, String)      '已搜索的地址不搜索
-        Sys_SoftIcoTrue = CType(xmlDoc.SelectSingleNode("Configuration/SoftIcoTrue").InnerText, String)      '是否加载图标库
-        Sys_IFGetDomainName = CType(xmlDoc.SelectSingleNode("Configuration/IFGetDomainName").InnerText, String)  '是否采集网址
+        Sys_IfShutDown = xmlDoc.SelectSingleNode("Configuration/IfShutDown").InnerText       '搜索完后是否自动关机
+        Sys_GetPauseNum = xmlDoc.SelectSingleNode("Configuration/GetPauseNum").InnerText      '获取份页数
+        Sys_PauseTimes = xmlDoc.SelectSingleNode("Configuration/PauseTimes").InnerText       '暂停时间
+        Sys_IfDelRepeat = xmlDoc.SelectSingleNode("Configuration/IfDelRepeat").InnerText      '已搜索的地址不搜索
+        Sys_SoftIcoTrue = xmlDoc.SelectSingleNode("Configuration/SoftIcoTrue").InnerText      '是否加载图标库
+        Sys_IFGetDomainName = xmlDoc.SelectSingleNode("Configuration/IFGetDomainName").InnerText  '是否采集网址
         Sys_RepTxt = xmlDoc.SelectSingleNode("Configuration/RepTxt").InnerText            '替换的文字
-        Sys_IfSaveLog = CType(xmlDoc.SelectSingleNode("Configuration/IfSaveLog").InnerText, String)      '是否保存日志
+        Sys_IfSaveLog = xmlDoc.SelectSingleNode("Configuration/IfSaveLog").InnerText      '是否保存日志
         xmlDoc = Nothing
     End Sub
     '---------------------------------------------------------加载编码库
