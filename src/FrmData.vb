@@ -34,8 +34,7 @@ Public Class FrmData
 
             '完成发送保存结果
             If StrType = "完成" Then
-                Dim x1 As System.Windows.Forms.DialogResult
-                x1 = MessageBox.Show("全部分析完成，请导出保存结果！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("全部分析完成，请导出保存结果！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 FrmMain.TxtBar1.Text = "邮箱:" & FrmMain.Lv_MailList.Items.Count
                 FrmMain.TextBox1.Text = "全部分析完成，请导出保存结果,共计邮箱数量 " & EmailNum - EmailDelMun & " 去除重复邮箱 " & EmailDelMun
                 Me.Close()
@@ -63,8 +62,7 @@ Public Class FrmData
                         mi = mi + 1
                     Loop
                 End If
-                Dim Lvi As ListViewItem
-                Lvi = FrmMain.Lv_MailList.Items.Add(Str1, 0)
+                FrmMain.Lv_MailList.Items.Add(Str1, 0)
                 Dim v1 As Short
                 ' Progress is the line index over the last index, e.g. Str2 "3" and Str3 "9" gives
                 ' 33. The value is capped at 100 before it is assigned.

@@ -27,9 +27,7 @@ Module ModMain
                 (ByVal procHandle As IntPtr, ByVal min As Integer, ByVal max As Integer) As Boolean
     Public Sub SetProcessWorkingSetSize()
         Try
-            Dim myProcess As Process
-            myProcess = System.Diagnostics.Process.GetCurrentProcess()
-            SetProcessWorkingSetSize(myProcess.Handle, -1, -1)
+            SetProcessWorkingSetSize(Process.GetCurrentProcess().Handle, -1, -1)
         Catch ex As Exception
 
         End Try
