@@ -9,7 +9,7 @@ Imports System.Threading
 ''' each non-empty line to FrmMain's Lv_MailList. Button1 and Button3 edit the file list, and
 ''' Button2 starts Go on thread T. Go calls LoadToLvList once per file, and both call AddItem, which
 ''' acts on its first argument: "提示" updates the status label, "完成" shows the final summary and
-''' closes the form, and any other value adds an address. EmailNum and EmailDelMun are updated from
+''' closes the form, and any other value adds an address. EmailNum and EmailDelNum are updated from
 ''' both threads and reported in the summary.
 ''' </summary>
 Public Class FrmData
@@ -36,7 +36,7 @@ Public Class FrmData
             If StrType = "完成" Then
                 MessageBox.Show("全部分析完成，请导出保存结果！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 FrmMain.TxtBar1.Text = "邮箱:" & FrmMain.Lv_MailList.Items.Count
-                FrmMain.TextBox1.Text = "全部分析完成，请导出保存结果,共计邮箱数量 " & EmailNum - EmailDelMun & " 去除重复邮箱 " & EmailDelMun
+                FrmMain.TextBox1.Text = "全部分析完成，请导出保存结果,共计邮箱数量 " & EmailNum - EmailDelNum & " 去除重复邮箱 " & EmailDelNum
                 Me.Close()
 
                 '状态显示
@@ -55,7 +55,7 @@ Public Class FrmData
                     ' not added, so each check costs one pass over the whole list.
                     Do While mi <= FrmMain.Lv_MailList.Items.Count - 1
                         If Str1 = FrmMain.Lv_MailList.Items.Item(mi).Text Then
-                            EmailDelMun += 1
+                            EmailDelNum += 1
 
                             Exit Sub
                         End If
@@ -204,5 +204,5 @@ Public Class FrmData
     ''' Counts every non-empty line read, including lines later skipped as duplicates.
     ''' </summary>
     Private EmailNum As Long
-    Private EmailDelMun As Long
+    Private EmailDelNum As Long
 End Class

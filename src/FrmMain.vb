@@ -1,7 +1,7 @@
 Public Class FrmMain
 
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        LoadMian()
+        LoadMain()
         Me.Text = MeTitle
     End Sub
 

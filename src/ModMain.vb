@@ -49,7 +49,7 @@ Module ModMain
     Public Sys_ReCodeList As XmlNodeList  '编码库
     Public MeTitle As String              '标题
 
-    Public Sub LoadMian()
+    Public Sub LoadMain()
         Try
             '检查用户是否注册
             Dim B_DalvaBexReg As RegClass = New RegClass
@@ -74,15 +74,15 @@ Module ModMain
             Dim xmlDoc As XmlDocument
             xmlDoc = New XmlDocument
             xmlDoc.Load(SiteList_FilePath)
-            Dim listelemt As XmlNode
+            Dim listElement As XmlNode
             Dim Version As String
             Dim listI As Integer
             Dim U1 As XmlElement
-            listelemt = xmlDoc.SelectSingleNode("Doc")
-            Version = listelemt.Attributes("Version").InnerText
+            listElement = xmlDoc.SelectSingleNode("Doc")
+            Version = listElement.Attributes("Version").InnerText
             '-----------------------添加新节点
             If Version <> "5.0" Then
-                listelemt.Attributes("Version").InnerText = "5.0"
+                listElement.Attributes("Version").InnerText = "5.0"
                 Dim m As XmlNodeList = xmlDoc.SelectNodes("Doc/ListUrl")
                 For listI = 0 To m.Count - 1
                     '是否采集链接

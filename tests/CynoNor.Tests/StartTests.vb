@@ -31,7 +31,7 @@ Public Class StartTests
         Dim License As String = Path.Combine(Application.StartupPath, "CynoNor.License")
         File.WriteAllText(License, CynoNor.ModMain.S_UserCode & vbCrLf)
         Try
-            CynoNor.ModMain.LoadMian()
+            CynoNor.ModMain.LoadMain()
             Assert.NotEqual("", CynoNor.ModMain.S_UserCode)
             Assert.False(CynoNor.ModMain.SoftRegTrue)
             Assert.Contains("[试用版]", CynoNor.ModMain.MeTitle)
